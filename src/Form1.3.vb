@@ -140,7 +140,7 @@ Partial Friend Class Form1
 
         testWebOK()  'necessaire avant ouverture site web
         LigneActive = 0
-        CR = vbCr
+        CR = Environment.NewLine
         Me.Text = "PoiBase10janv1 V1.2" + "  " + "ZK2012"
 
         FicDefaut = "mesStations.csv"

@@ -114,7 +114,7 @@ Partial Friend Class Form1
         ' Each pass searches the whole string again, so sep1 must not be empty and sep2 must not
         ' contain sep1, or the loop never ends.
         Do Until p1 <= 0
-            chninter = Mid(chn, 1, p1 - l1)
+            chninter = Mid(chn, 1, p1 - 1)
             chn = chninter & sep2 & Mid(chn, p1 + l1, chn.Length - p1 - l1 + 1)
             p1 = chn.IndexOf(sep1) + 1
         Loop
@@ -164,6 +164,7 @@ Partial Friend Class Form1
         creation_Entetes()
         FicActuel = FicDefaut
         Label4.Text = FicActuel
+        Init_2()
     End Sub
     Private Sub Command4_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command4.Click
         On Error GoTo Quitter
@@ -314,7 +315,7 @@ Err:
                 ' With FlagSuffix, a filter for the mode's suffix is added and preselected.
                 ' FilterIndex is 1-based.
                 If FlagSuffix Then
-                    CMDialog1Open.Filter = "Fichiers CSV |*.csv|fichiers " & Cliquetxt & "|" & Cliquetxt & "|Tous les fichiers *.* |*.*"
+                    CMDialog1Open.Filter = "Fichiers CSV |*.csv|fichiers " & Cliquetxt & "|*" & Cliquetxt & "|Tous les fichiers *.* |*.*"
                     CMDialog1Open.FilterIndex = 2
                 Else
                     CMDialog1Open.Filter = "Fichiers CSV |*.csv|Tous les fichiers *.* |*.*"
@@ -348,7 +349,7 @@ Err:
                 End If
                 CMDialog1Save.FilterIndex = 1
                 If FlagSuffix Then
-                    CMDialog1Save.Filter = "Fichiers CSV |*.csv|fichiers " & Cliquetxt & "| " & Cliquetxt & "|Tous les fichiers *.* |*.*"
+                    CMDialog1Save.Filter = "Fichiers CSV |*.csv|fichiers " & Cliquetxt & "|*" & Cliquetxt & "|Tous les fichiers *.* |*.*"
                     CMDialog1Save.FilterIndex = 2
                 Else
                     CMDialog1Save.Filter = "Fichiers CSV |*.csv|Tous les fichiers *.* |*.*"

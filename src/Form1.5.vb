@@ -8,7 +8,7 @@ Partial Class Form1
     Private WithEvents _Text1_2 As System.Windows.Forms.TextBox
     Public WithEvents Command4 As System.Windows.Forms.Button
 
-    Public Sub flash(ByRef couleur As Double, ByRef chn As String, ByRef delai As Double)
+    Public Sub flash(ByRef couleur As Double, ByRef chn As String, Optional ByRef delai As Double = 1)
         Dim h0 As Integer
         FraFlash.BackColor = System.Drawing.ColorTranslator.FromOle(CInt(couleur))
         LblflashX.BackColor = Color.White

@@ -6,8 +6,6 @@ Partial Class Form1
     Inherits System.Windows.Forms.Form
 
 #Region "Gestion des MAJ de l'application"
-    Private Const Ficweb_maj As String = "http://updates.example/POI_base/Poi_Base.exe.maj"
-    Private Const Adresse_Maj As String = "http://updates.example/POI_base/"
 
     ''' <summary>
     ''' Returns the last field of the downloaded update file. On any download or read failure it

@@ -166,7 +166,7 @@ Module Module1
     ''' True only when FileInfo.Length succeeds. A missing file, or a path naming a directory,
     ''' raises an error and gives False.
     ''' </summary>
-    Public Function ExisteFile(ByVal FileN As String, ByRef Msg As String, ByRef oui As Integer) As Boolean
+    Public Function ExisteFile(ByVal FileN As String, Optional ByRef Msg As String = "", Optional ByRef oui As Integer = 0) As Boolean
         Dim long_fic As Integer
         Dim Buf As String
         ExisteFile = False
