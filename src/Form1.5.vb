@@ -61,7 +61,7 @@ Partial Class Form1
             ' first.
             pn = IIf(chn = "" And False, 0, chn.LastIndexOf("?c=") + 1) + "?c=".Length
             pospoint = IIf(chn = "" And False, 0, chn.LastIndexOf("&z=") + 1)
-            chn = Mid(chn, pn, pospoint - pn - "?c=".Length)
+            chn = Mid(chn, pn, pospoint - pn)
             pt0 = chn.Split(CChar(","))
             x0 = Val(pt0(0))
             y0 = Val(pt0(1))

@@ -102,8 +102,7 @@ Public Class FenetreTests
     Public Sub J28_Distance_a_la_reference_en_km_ou_en_m_et_ses_messages()
         Ui.Agir(Sub()
                     Dim cliquer = Sub(bouton As Integer, lon As String, lat As String)
-                                      Ui.Window.Text1(0).Text = lon
-                                      Ui.Window.Text1(1).Text = lat
+                                      Ui.Remplir(lon, lat)
                                       Ui.Window.Command10(bouton).PerformClick()
                                   End Sub
                     RefLat = 0

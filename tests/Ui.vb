@@ -83,6 +83,13 @@ Friend Module Ui
         Window.ListeCharge(fichier)
     End Sub
 
+    ''' <summary>Types the texts into the boxes, from the first on.</summary>
+    Friend Sub Remplir(ParamArray textes() As String)
+        For i = 0 To textes.Length - 1
+            Window.Text1(i).Text = textes(i)
+        Next
+    End Sub
+
     ''' <summary>The nine boxes, joined with ';'.</summary>
     Friend Function Boites() As String
         Return String.Join(";", Window.Text1.Select(Function(t) t.Text))
