@@ -76,7 +76,7 @@ Public Class FenetreTests
                     Assert.Equal({"a", "b", "n2"}, Lignes())
                     Ui.Window.Text1(2).Text = "N2"
                     Ui.Window.Command1(1).PerformClick()
-                    Assert.Equal("n0;n1;N2;n3;n4;n5;n6;n7;n8", String.Join(";", Ui.Window.ListView2.Items(2).SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(c) c.Text)))
+                    Assert.Equal("n0;n1;N2;n3;n4;n5;n6;n7;n8", Ui.Rangee(Ui.Window.ListView2.Items(2)))
                     Ui.Window.ListView2.FocusedItem = Ui.Window.ListView2.Items(1)
                     Ui.Declencher(Ui.Window.ListView2, "OnClick", EventArgs.Empty)
                     Ui.Window.Command1(3).PerformClick()

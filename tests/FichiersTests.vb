@@ -1,7 +1,6 @@
 ''' <summary>Start and the Fichiers and Options menus (J1 to J10).</summary>
 Public Class FichiersTests
     Private ReadOnly Fichier As String = Path.Combine(Ui.Dossier, "liste.csv")
-    Private ReadOnly Ini As String = Path.Combine(Ui.Dossier, "PoiBase10janv1.ini")
 
     Private Function Lancer() As (Fenetre As Form1, Textes As List(Of String))
         Dim fenetre As Form1 = Nothing
@@ -92,7 +91,7 @@ Public Class FichiersTests
                     Ui.Grille("1;2;3;4;5;6;7;8;9")
                     My.Computer.Clipboard.SetText("1.2,45.8,""P1(05.03.13 14:20 A)""" & vbCr & " 2.3 ,46.1,""P2(31.12.99 08:05 B)""")
                     Ui.Window.mnfic(8).PerformClick()
-                    Dim lignes = Ui.Window.ListView2.Items.Cast(Of ListViewItem).Select(Function(i) String.Join(";", i.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(c) c.Text))).ToList()
+                    Dim lignes = Ui.Window.ListView2.Items.Cast(Of ListViewItem).Select(AddressOf Ui.Rangee).ToList()
                     Assert.Equal({"1;2;3;4;5;6;7;8;9", "1.2;45.8;P1;05/03/2013;14:20;A;;;;", "2.3;46.1;P2;31/12/1999;08:05;B;;;;"}, lignes)
                 End Sub)
     End Sub

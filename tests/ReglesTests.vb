@@ -38,8 +38,7 @@ Public Class ReglesTests
 
     <Fact>
     Public Sub Parametres_relus_apres_IniSauve()
-        Dim ini = Path.Combine(Ui.Dossier, "PoiBase10janv1.ini")
-        Dim lu = File.ReadAllText(ini)
+        Dim lu = File.ReadAllText(Ui.Ini)
         Ui.Agir(Sub()
                     FicDefaut = "f.csv" : RepDefaut = "rep" : SuffBot = ".B" : SuffPOI = ".P"
                     FMode = 1 : FlagSuffix = True
@@ -53,6 +52,6 @@ Public Class ReglesTests
                     Assert.True(FlagSuffix)
                     SuffBot = ".Bot" : SuffPOI = ".Poi"
                 End Sub)
-        File.WriteAllText(ini, lu)
+        File.WriteAllText(Ui.Ini, lu)
     End Sub
 End Class

@@ -5,6 +5,7 @@
 Friend Module Ui
     Friend ReadOnly Dossier As String = AppDomain.CurrentDomain.BaseDirectory
     Friend ReadOnly Stations As String = Path.Combine(Dossier, "stations.csv")
+    Friend ReadOnly Ini As String = Path.Combine(Dossier, "PoiBase10janv1.ini")
     Friend Window As Form1
     Private Boucle As Threading.Thread
 
@@ -15,7 +16,7 @@ Friend Module Ui
         File.WriteAllText(Stations, "ligne lue puis ôtée par Init_2;0;x;01/01/2020;a;b;c;d;e" & vbCrLf &
                           "1.25;45.83;Limoges;02/03/2021;chêne;bois;Z1;GC;87" & vbCrLf &
                           "2.35;48.85;Paris;10/05/2019;tilleul;parc;Z2;AB;75" & vbCrLf)
-        File.WriteAllLines(Path.Combine(Dossier, "PoiBase10janv1.ini"), {"", "FICDEFAUT =" & Stations,
+        File.WriteAllLines(Ini, {"", "FICDEFAUT =" & Stations,
             "ENTETESMYCO =Lon;Lat;Lieu;Date;Espèces;Ecologie;Zone;R/Dét;Dep", "MODE =1", "SUFFIXE=True"})
         Dim pret As New Threading.ManualResetEvent(False)
         Boucle = New Threading.Thread(Sub()
@@ -89,6 +90,11 @@ Friend Module Ui
             Window.Text1(i).Text = textes(i)
         Next
     End Sub
+
+    ''' <summary>The fields of a grid row, joined with ';'.</summary>
+    Friend Function Rangee(ligne As ListViewItem) As String
+        Return String.Join(";", ligne.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(c) c.Text))
+    End Function
 
     ''' <summary>The nine boxes, joined with ';'.</summary>
     Friend Function Boites() As String

@@ -35,8 +35,8 @@ Module WebStandIn
 
     ''' <summary>The place nearest to the "lat,lon" pair given under the query key.</summary>
     Private Function Proche(url As Uri, cle As String) As Lieu
-        Dim valeur = url.Query.TrimStart("?"c).Split("&"c).First(Function(p) p.StartsWith(cle & "=")).Substring(cle.Length + 1)
-        Dim lat = Nombre(valeur.Split(","c)(0)), lon = Nombre(valeur.Split(","c)(1))
+        Dim paire = url.Query.TrimStart("?"c).Split("&"c).First(Function(p) p.StartsWith(cle & "=")).Substring(cle.Length + 1).Split(","c)
+        Dim lat = Nombre(paire(0)), lon = Nombre(paire(1))
         Dim echelle = Math.Cos(lat * Math.PI / 180)
         Return Lieux.OrderBy(Function(l) (l.Lat - lat) ^ 2 + ((l.Lon - lon) * echelle) ^ 2).First()
     End Function
