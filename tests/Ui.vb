@@ -13,6 +13,8 @@ Friend Module Ui
     Friend Sub Demarrer()
         If Boucle IsNot Nothing Then Return
         Environment.CurrentDirectory = Dossier
+        ' Mono's file dialogs fall back to the Desktop when their remembered folder is gone.
+        Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory))
         File.WriteAllText(Stations, "ligne lue puis ôtée par Init_2;0;x;01/01/2020;a;b;c;d;e" & vbCrLf &
                           "1.25;45.83;Limoges;02/03/2021;chêne;bois;Z1;GC;87" & vbCrLf &
                           "2.35;48.85;Paris;10/05/2019;tilleul;parc;Z2;AB;75" & vbCrLf)
