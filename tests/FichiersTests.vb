@@ -57,6 +57,7 @@ Public Class FichiersTests
 
     <Fact>
     Public Sub J4_Sauver_sous_remplace_l_extension_par_le_suffixe_du_mode()
+        Ui.Demarrer()
         Dim sortie = Path.Combine(Ui.Dossier, "sortie" & SuffBot & ".CSV")
         File.Delete(sortie)
         Ui.Agir(Sub()
@@ -107,6 +108,7 @@ Public Class FichiersTests
 
     <Fact>
     Public Sub J9_Sauver_parametres_fait_du_fichier_courant_le_fichier_par_defaut()
+        Ui.Demarrer()
         Dim lu = File.ReadAllText(Ini)
         Ui.Agir(Sub()
                     Ui.Grille("1;2;3;4;5;6;7;8;9")

@@ -38,6 +38,7 @@ Public Class ReglesTests
 
     <Fact>
     Public Sub Parametres_relus_apres_IniSauve()
+        Ui.Demarrer()
         Dim lu = File.ReadAllText(Ui.Ini)
         Ui.Agir(Sub()
                     FicDefaut = "f.csv" : RepDefaut = "rep" : SuffBot = ".B" : SuffPOI = ".P"
