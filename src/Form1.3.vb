@@ -149,8 +149,6 @@ Partial Friend Class Form1
         ChnEntetePOI = "Longitude; Latitude;" + " " + "Lieudit;" + " " + "date ; texte1;texte2" + ";" + "type POI;" + "accomp" + ";" + "Dep"
         SuffBot = ".Bot"
         SuffPOI = ".Poi"
-        Text2(0).Text = SuffBot
-        Text2(1).Text = SuffPOI
         Me.mnfic(3).Enabled = False
 
         Dim i As Integer
@@ -161,6 +159,9 @@ Partial Friend Class Form1
 
         ' It must come after the defaults above, which it either overrides or saves on first run.
         IniCharge()
+        ' The suffix boxes show the suffixes in force, those of the settings file if it has them.
+        Text2(0).Text = SuffBot
+        Text2(1).Text = SuffPOI
         Dim s As String = ChnEnteteMyco
 
         ' This runs after IniCharge, so a heading from the settings file is used. The default
@@ -329,7 +330,10 @@ Partial Friend Class Form1
                 '                   SUPPRIMER LIGNE
                 ListView2.Items.RemoveAt(LigneActive - 1)
                 ' The active line follows whichever item holds focus after the removal, converted
-                ' back to 1-based.
+                ' back to 1-based. When no item holds focus, none is active: LigneActive stays 0
+                ' and the label is emptied, as after Effacer la grille.
+                LigneActive = 0
+                Me.Label7.Text = " "
                 LigneActive = ListView2.FocusedItem.Index + 1
                 Label3.Text = "LigneActive " & LigneActive
                 ListView2.Items(LigneActive - 1).ForeColor = Color.Red

@@ -239,9 +239,7 @@ Quitter:
             Text1(1).Text = CdblStr(Text1(1).Text)
 
             Text1(2).Text = ListView2.Items.Item(ligne - 1).SubItems(2).Text
-            ' Reading SubItems(3) to (8) needs nine columns. A row loaded with four to eight
-            ' fields raises an error here, and On Error jumps to Err, leaving the earlier boxes
-            ' already filled.
+            ' Reading SubItems(3) to (8) needs nine columns, which the loaders give every row.
             Text1(3).Text = ListView2.Items.Item(ligne - 1).SubItems(3).Text
             Text1(4).Text = ListView2.Items.Item(ligne - 1).SubItems(4).Text
             Text1(5).Text = ListView2.Items.Item(ligne - 1).SubItems(5).Text
@@ -320,8 +318,8 @@ Err:
                 Else
                     CMDialog1Open.Filter = "Fichiers CSV |*.csv|Tous les fichiers *.* |*.*"
                 End If
-                CMDialog1Open.InitialDirectory = FicDefaut
-                CMDialog1Open.ShowDialog()
+                CMDialog1Open.InitialDirectory = RepDefaut
+                If CMDialog1Open.ShowDialog() <> DialogResult.OK Then Exit Sub
                 NomComplet = CMDialog1Open.FileName
                 RepDefaut = System.IO.Path.GetDirectoryName(CMDialog1Open.FileName)
                 ListeCharge(NomComplet)
@@ -395,6 +393,8 @@ Err:
                 Exit Sub
         End Select
 Quitter:
+        ' A failed open or save is told, so that no one believes the list was written.
+        If Err.Number <> 0 Then MsgBox(Err.Description)
     End Sub
     Sub ListeSauve(ByRef nomfic As String)
         Dim ligneecr As String = ""
@@ -405,9 +405,8 @@ Quitter:
         FileClose(2)
         For i = 1 To ListView2.Items.Count
             ligneecr = ligneecr & ListView2.Items.Item(i - 1).SubItems(0).Text
-            ' Every row needs at least nine columns (SubItems 0 to 8). There is no error handler
-            ' here, so a shorter row raises the error to the caller. A field containing ";" is
-            ' split into extra fields on reload.
+            ' Every row has at least nine columns (SubItems 0 to 8), as the loaders pad short
+            ' lines. A field containing ";" is split into extra fields on reload.
             For j = 1 To 8
                 ligneecr = ligneecr & ";" & ListView2.Items.Item(i - 1).SubItems(j).Text
             Next j
@@ -433,7 +432,7 @@ Quitter:
             FileClose(2)
             FileOpen(2, nomfic, OpenMode.Input)
             ' This is the same read-before-test loop as ListeCharge. An empty file fails the first
-            ' LineInput, and On Error jumps to Err.
+            ' LineInput, and On Error jumps to Err, which closes the file.
             Do
                 Longitemp = 0
                 ligne = LineInput(2)
@@ -443,8 +442,9 @@ Quitter:
                 ' skipped, yet LigneActive is still counted for them.
                 If Longitemp > 3 Then
                     Dim it As ListViewItem = ListView2.Items.Add(s1(0))
-                    For i = 1 To Longitemp - 1 'equivaut à (s1.GetUpperBound(0)
-                        it.SubItems.Add(s1(i))
+                    ' A row gets nine columns at least, the missing fields empty.
+                    For i = 1 To Math.Max(Longitemp - 1, 8)
+                        it.SubItems.Add(If(i < Longitemp, s1(i), ""))
                     Next
                     it = Nothing
                 End If
@@ -459,6 +459,7 @@ Quitter:
             FileClose(2)
         End If
 Err:
+        FileClose(2)
     End Sub
     Sub ListeCharge(ByRef nomfic As String)
         Dim s1() As String
@@ -481,8 +482,9 @@ Err:
                 Longitemp = s1.GetUpperBound(0) + 1
                 If Longitemp > 3 Then
                     Dim it As ListViewItem = ListView2.Items.Add(s1(0))
-                    For i = 1 To Longitemp - 1 'equivaut à (s1.GetUpperBound(0)
-                        it.SubItems.Add(s1(i))
+                    ' A row gets nine columns at least, the missing fields empty.
+                    For i = 1 To Math.Max(Longitemp - 1, 8)
+                        it.SubItems.Add(If(i < Longitemp, s1(i), ""))
                     Next
                     it = Nothing
                 End If
@@ -599,17 +601,19 @@ Err:
         Dim coeff As String = "0.00000735680779678839"
         Cliquetxt = "http://www.geoportail.gouv.fr/donnee/51/cartes-ign?c="
         If Val(Text1(0).Text) = 0 Then
+            ' Without a longitude, a fixed default view opens instead of a point.
             Cliquetxt = "http://www.geoportail.gouv.fr/donnee/51/cartes-ign?c=1.2632771507873533,45.83549696862253&z=0.000010728836056182225&l=GEOGRAPHICALGRIDSYSTEMS.MAPS.3D$GEOPORTAIL:OGC:WMTS@aggregate(1)&permalink=yes"
-        End If
-        If Text1(0).Text <> "" Then
-            lon = CvDecUS(Text1(0).Text)
-            Cliquetxt = Cliquetxt & lon
-        End If
-        If Text1(1).Text <> "" Then
-            lat = CvDecUS(Text1(1).Text)
-            ' The c parameter takes longitude first, then latitude. %28 and %29 are the
-            ' URL-encoded brackets of "(1)".
-            Cliquetxt = Cliquetxt & "," & lat & "&z=" & coeff & "&l=GEOGRAPHICALGRIDSYSTEMS.MAPS.3D$GEOPORTAIL:OGC:WMTS@aggregate%281%29&permalink=yes"
+        Else
+            If Text1(0).Text <> "" Then
+                lon = CvDecUS(Text1(0).Text)
+                Cliquetxt = Cliquetxt & lon
+            End If
+            If Text1(1).Text <> "" Then
+                lat = CvDecUS(Text1(1).Text)
+                ' The c parameter takes longitude first, then latitude. %28 and %29 are the
+                ' URL-encoded brackets of "(1)".
+                Cliquetxt = Cliquetxt & "," & lat & "&z=" & coeff & "&l=GEOGRAPHICALGRIDSYSTEMS.MAPS.3D$GEOPORTAIL:OGC:WMTS@aggregate%281%29&permalink=yes"
+            End If
         End If
         If WebOK Then
             AppelWeb(Cliquetxt)

@@ -193,24 +193,26 @@ erreur:
 
         chn = My.Computer.Clipboard.GetText
         lg(0) = Chr(13).ToString
-        ' Lines are split on CR alone. A row is added for every piece, whatever decode_poi_Warner
-        ' reports in Ligneptr.
+        ' Lines are split on CR alone. A row is added only for a piece that decode_poi_Warner
+        ' reads whole (Ligneptr 0), so an empty or malformed piece adds nothing.
         result = chn.Split(lg, StringSplitOptions.None)
 
         For Each CP In result
             decode_poi_Warner(CP, tbl, Ligneptr)
-            With ListView2.Items.Add(tbl(0))
-                .SubItems.Add(tbl(1))
-                .SubItems.Add(tbl(2))
-                .SubItems.Add(tbl(3))
-                .SubItems.Add(tbl(4))
-                .SubItems.Add(tbl(5))
-                .SubItems.Add(tbl(6))
-                .SubItems.Add(tbl(7))
-                .SubItems.Add(tbl(8))
-                .SubItems.Add(tbl(9))
-            End With
-            LigneActive = LigneActive + 1
+            If Ligneptr = 0 Then
+                With ListView2.Items.Add(tbl(0))
+                    .SubItems.Add(tbl(1))
+                    .SubItems.Add(tbl(2))
+                    .SubItems.Add(tbl(3))
+                    .SubItems.Add(tbl(4))
+                    .SubItems.Add(tbl(5))
+                    .SubItems.Add(tbl(6))
+                    .SubItems.Add(tbl(7))
+                    .SubItems.Add(tbl(8))
+                    .SubItems.Add(tbl(9))
+                End With
+                LigneActive = LigneActive + 1
+            End If
         Next
 
     End Sub
@@ -402,8 +404,10 @@ erreur:
         url = Cible
         ' A network or HTTP failure raises out of this method to the caller.
         fichier = wc.OpenRead(url)
-        Dim mysr As New System.IO.StreamReader(fichier)
-        result = mysr.ReadToEnd()
+        ' Closing the reader at End Using closes the stream, whether the reading ends or fails.
+        Using mysr As New System.IO.StreamReader(fichier)
+            result = mysr.ReadToEnd()
+        End Using
         urlElts = "<formatted_address>"
         ' Takes the text between the first <formatted_address> and the next closing tag. If the
         ' closing tag is absent, the address field is cleared.
@@ -622,8 +626,10 @@ erreur:
         wc = New System.Net.WebClient
         url = Cible
         fichier = wc.OpenRead(url)
-        Dim mysr As New System.IO.StreamReader(fichier)
-        result = mysr.ReadToEnd()
+        ' Closing the reader at End Using closes the stream, whether the reading ends or fails.
+        Using mysr As New System.IO.StreamReader(fichier)
+            result = mysr.ReadToEnd()
+        End Using
         urlElts = "elevation"
         ' With a reply laid out as "elevation" : 1608.6, the start skips the word plus three
         ' characters and lands on the blank before the number, which Val ignores. The value ends

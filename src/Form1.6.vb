@@ -53,8 +53,9 @@ Partial Class Form1
     Function Date_Application_active() As String
         Dim str As String
         ' This format must match the one parsed in verification_MAJ and the one in the web file,
-        ' e.g. 05/09/2010/14/30.
-        str = System.IO.File.GetLastWriteTime(Nom_Fic_exe).ToString("dd/MM/yyyy/HH/mm")
+        ' e.g. 05/09/2010/14/30. The invariant culture keeps the slashes whatever the system's
+        ' date separator.
+        str = System.IO.File.GetLastWriteTime(Nom_Fic_exe).ToString("dd/MM/yyyy/HH/mm", Globalization.CultureInfo.InvariantCulture)
         Return str
     End Function
     Sub verification_MAJ()
@@ -64,14 +65,14 @@ Partial Class Form1
         Buf1 = Date_Application_active()
         Buf1 = Trim(Buf1)
         ' This parse sits outside the Try, so a failure here reaches the caller.
-        dat1 = Date.ParseExact(Buf1, "dd/MM/yyyy/HH/mm", Nothing)
+        dat1 = Date.ParseExact(Buf1, "dd/MM/yyyy/HH/mm", Globalization.CultureInfo.InvariantCulture)
 
         Try
             Buf2 = Date_fic_MAJ_application_web()
             Buf2 = Trim(Buf2)
-            ' A "" from a failed download makes ParseExact throw, and the empty Catch then ends
-            ' the check silently.
-            dat2 = Date.ParseExact(Buf2, "dd/MM/yyyy/HH/mm", Nothing)
+            ' A "" from a failed download, already told, makes ParseExact throw, and the Catch
+            ' then ends the check. Any other text that does not parse is told there.
+            dat2 = Date.ParseExact(Buf2, "dd/MM/yyyy/HH/mm", Globalization.CultureInfo.InvariantCulture)
             ' The comparison is to the minute, since seconds are not in the format.
             If dat1 < dat2 Then
                 rep = MsgBox("Une version plus récente est disponible : souhaitez vous télécharger la mise à jour ?", MsgBoxStyle.YesNo)
@@ -82,6 +83,7 @@ Partial Class Form1
                 rep = MsgBox("Votre version est à jour", MsgBoxStyle.OkOnly)
             End If
         Catch
+            If Buf2 <> "" Then MsgBox("date de mise à jour illisible : " & Buf2)
         End Try
 
     End Sub

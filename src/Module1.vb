@@ -167,7 +167,7 @@ Module Module1
     ''' raises an error and gives False.
     ''' </summary>
     Public Function ExisteFile(ByVal FileN As String, Optional ByRef Msg As String = "", Optional ByRef oui As Integer = 0) As Boolean
-        Dim long_fic As Integer
+        Dim long_fic As Long
         Dim Buf As String
         ExisteFile = False
 
@@ -251,10 +251,10 @@ Module Module1
 
             ' Both points are on the equator here. Since cos²α is zero, the division below cannot
             ' run, so the distance is taken along the equator from rA and the longitude
-            ' difference.
+            ' difference, in km like the result below.
             If rCosSqAlpha = CDbl(0) Then
                 'cas pour longitude = 0  5/09/10
-                DistGeodes = Math.Abs(rA * rL)
+                DistGeodes = Math.Abs(rA * rL) / CDbl(1000)
                 Exit Function
             End If
 
@@ -271,7 +271,6 @@ Module Module1
             args = (1 - C) * (rF * rSinAlpha)
             argd2 = rSigma + C * rSinSigma
             argd3 = rCos2SigmaC + C * rCosSigma * (-1 + 2 * rCos2SigmaC * rCos2SigmaC)
-            rLambdaP = rL2 + args * argd2 * argd3
             Application.DoEvents()
 
         Loop
@@ -294,10 +293,10 @@ Module Module1
         B = rA2 / CDbl(1024) * argd2
         args = (-3 + 4 * rCos2SigmaC * rCos2SigmaC)
         argd2 = (-3 + 4 * rSinSigma * rSinSigma)
-        argd3 = (6 * rCos2SigmaC * args)
+        argd3 = (rCos2SigmaC * args * argd2)
         Dim argd4 As Double = (-1 + 2 * rCos2SigmaC * rCos2SigmaC)
-        Dim argd5 As Double = (4 * (rCosSigma * argd4 - B) / argd3)
-        rDeltaSigma = B * rSinSigma * (rCos2SigmaC + B / argd5)
+        Dim argd5 As Double = (rCosSigma * argd4 - B / 6 * argd3)
+        rDeltaSigma = B * rSinSigma * (rCos2SigmaC + B / 4 * argd5)
         DistGeodes = rB * rA * (rSigma - rDeltaSigma)
         ' Converts metres to kilometres.
         DistGeodes = DistGeodes / CDbl(1000)
@@ -366,7 +365,7 @@ L0:
                 ' comparison only when both are dates. Mixed cells fall back to string order.
                 ' Descending swaps the operands.
                 If IsNumeric(string_x) And IsNumeric(string_y) Then
-                    Return Val(string_x).CompareTo(Val(string_y))
+                    Return CvDec(string_x).CompareTo(CvDec(string_y))
                 ElseIf IsDate(string_x) And IsDate(string_y) Then
                     Return DateTime.Parse(string_x).CompareTo( _
                         DateTime.Parse(string_y))
@@ -376,7 +375,7 @@ L0:
 
             Else
                 If IsNumeric(string_x) And IsNumeric(string_y) Then
-                    Return Val(string_y).CompareTo(Val(string_x))
+                    Return CvDec(string_y).CompareTo(CvDec(string_x))
                 ElseIf IsDate(string_x) And IsDate(string_y) Then
                     Return DateTime.Parse(string_y).CompareTo( _
                         DateTime.Parse(string_x))

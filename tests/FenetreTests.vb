@@ -117,6 +117,9 @@ Public Class FenetreTests
                     Assert.Equal(Format(343.24, "#0.00") & " km", Ui.Window.Text5.Text)
                     cliquer(1, "2.35", "48.854")
                     Assert.Equal(Format(444.8, "#0.0") & " m", Ui.Window.Text5.Text)
+                    cliquer(0, "0", "45")
+                    cliquer(1, "5", "-45")
+                    Assert.Equal(Format(9982.1, "#0.00") & " km", Ui.Window.Text5.Text)
                 End Sub)
     End Sub
 

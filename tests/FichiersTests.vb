@@ -42,17 +42,26 @@ Public Class FichiersTests
                     Assert.Equal("1.5;46.5;Guéret;01/06/2022;a;b;c;d;23", Ui.Boites())
                     Assert.True(Ui.Window.mnfic(3).Enabled)
                 End Sub)
+        Ui.Agir(Sub() Ui.Window.ListView2.Items(1).Text = "3,5")
+        Ui.Repondre(Sub() Ui.Window.mnfic(2).PerformClick(), DialogResult.Yes, DialogResult.Cancel)
+        Ui.Agir(Sub() Assert.Equal("3,5", Ui.Window.ListView2.Items(1).Text))
+        Assert.Equal(Fichier, FicActuel)
     End Sub
 
     <Fact>
     Public Sub J3_Sauver_ecrit_neuf_champs_par_ligne_dans_le_fichier_courant()
         Ui.Agir(Sub()
-                    Ui.Grille("1;2;3;4;5;6;7;8;9", "a;b;c;d;e;f;g;h;i")
+                    Ui.Grille("1;2;3;4;5;6;7;8;9", "a;b;c;d;e;f;g;h;i", "w;x;y;z")
                     Ui.Window.ListView2.Items(1).SubItems(2).Text = "C"
                     Ui.Window.mnfic(3).Enabled = True
                     Ui.Window.mnfic(3).PerformClick()
                 End Sub)
-        Assert.Equal({"1;2;3;4;5;6;7;8;9", "a;b;C;d;e;f;g;h;i", ""}, File.ReadAllLines(FicActuel))
+        Assert.Equal({"1;2;3;4;5;6;7;8;9", "a;b;C;d;e;f;g;h;i", "w;x;y;z;;;;;", ""}, File.ReadAllLines(FicActuel))
+        Dim courant = FicActuel
+        FicActuel = Path.Combine(Ui.Dossier, "absent", "liste.csv")
+        Dim textes = Ui.Repondre(Sub() Ui.Window.mnfic(3).PerformClick(), DialogResult.OK)
+        FicActuel = courant
+        Assert.Single(textes)
     End Sub
 
     <Fact>
@@ -90,7 +99,7 @@ Public Class FichiersTests
     Public Sub J7_Import_presse_papier_decode_les_POI_et_le_siecle_de_la_date()
         Ui.Agir(Sub()
                     Ui.Grille("1;2;3;4;5;6;7;8;9")
-                    My.Computer.Clipboard.SetText("1.2,45.8,""P1(05.03.13 14:20 A)""" & vbCr & " 2.3 ,46.1,""P2(31.12.99 08:05 B)""")
+                    My.Computer.Clipboard.SetText("1.2,45.8,""P1(05.03.13 14:20 A)""" & vbCr & "sans virgule" & vbCr & " 2.3 ,46.1,""P2(31.12.99 08:05 B)""" & vbCr)
                     Ui.Window.mnfic(8).PerformClick()
                     Dim lignes = Ui.Window.ListView2.Items.Cast(Of ListViewItem).Select(AddressOf Ui.Rangee).ToList()
                     Assert.Equal({"1;2;3;4;5;6;7;8;9", "1.2;45.8;P1;05/03/2013;14:20;A;;;;", "2.3;46.1;P2;31/12/1999;08:05;B;;;;"}, lignes)

@@ -22,6 +22,7 @@ Public Class ReglesTests
         Dim p1 = Point(-37.95103342, 144.42486789), p2 = Point(-37.65282114, 143.92649553)
         Assert.Equal(54.972271, DistGeodes(p1, p2), 3)
         Assert.Equal(0.0, DistGeodes(p1, p1))
+        Assert.Equal(111.319, DistGeodes(Point(0, 0), Point(0, 1)), 3)
     End Sub
 
     <Fact>
@@ -34,6 +35,13 @@ Public Class ReglesTests
         Assert.True(monte.Compare(New ListViewItem("seul"), ligne("a")) < 0)
         Assert.True(descend.Compare(ligne("9"), ligne("10")) > 0)
         Assert.True(descend.Compare(ligne("a"), ligne("b")) > 0)
+        Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("fr-FR")
+        Try
+            Assert.True(monte.Compare(ligne("1,9"), ligne("1,2")) > 0)
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
     End Sub
 
     <Fact>

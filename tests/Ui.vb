@@ -41,7 +41,8 @@ Friend Module Ui
 
     ''' <summary>
     ''' Runs the action on the window's thread and answers the modal boxes it opens, in turn: the
-    ''' message boxes with the DialogResults given, the file dialogs with the names given (and OK).
+    ''' message boxes with the DialogResults given, the file dialogs with the names given (and OK), or
+    ''' with the next DialogResult once the names are used up.
     ''' Returns the texts of the message boxes.
     ''' </summary>
     Friend Function Repondre(action As Action, ParamArray reponses() As Object) As List(Of String)
@@ -58,8 +59,8 @@ Friend Module Ui
                          If texte Is Nothing AndAlso noms.Count > 0 Then
                              boite.Controls.OfType(Of ComboBox).First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = noms.Dequeue()
                              boite.Controls.OfType(Of Button).First(Function(b) b.Text = "Open" OrElse b.Text = "Save").PerformClick()
-                         ElseIf texte IsNot Nothing AndAlso boutons.Count > 0 Then
-                             textes.Add(CStr(texte.GetValue(boite)))
+                         ElseIf boutons.Count > 0 Then
+                             If texte IsNot Nothing Then textes.Add(CStr(texte.GetValue(boite)))
                              boite.DialogResult = boutons.Dequeue()
                          End If
                      End Sub
