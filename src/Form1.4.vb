@@ -604,10 +604,8 @@ Err:
             ' Without a longitude, a fixed default view opens instead of a point.
             Cliquetxt = "http://www.geoportail.gouv.fr/donnee/51/cartes-ign?c=1.2632771507873533,45.83549696862253&z=0.000010728836056182225&l=GEOGRAPHICALGRIDSYSTEMS.MAPS.3D$GEOPORTAIL:OGC:WMTS@aggregate(1)&permalink=yes"
         Else
-            If Text1(0).Text <> "" Then
-                lon = CvDecUS(Text1(0).Text)
-                Cliquetxt = Cliquetxt & lon
-            End If
+            lon = CvDecUS(Text1(0).Text)
+            Cliquetxt = Cliquetxt & lon
             If Text1(1).Text <> "" Then
                 lat = CvDecUS(Text1(1).Text)
                 ' The c parameter takes longitude first, then latitude. %28 and %29 are the

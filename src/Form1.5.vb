@@ -421,7 +421,6 @@ erreur:
         Else
             _Text1_2.Text = ""
         End If
-        fichier.Close()
 
     End Sub
 
@@ -648,7 +647,6 @@ erreur:
         Else
             _Text1_2.Text = ""
         End If
-        fichier.Close()
     End Sub
 
     Private Function Coord_pour_Google() As String

@@ -268,11 +268,6 @@ Module Module1
             rLambda = rL2 + db * (rSigma + C * rSinSigma * da)
             Application.DoEvents()
 
-            args = (1 - C) * (rF * rSinAlpha)
-            argd2 = rSigma + C * rSinSigma
-            argd3 = rCos2SigmaC + C * rCosSigma * (-1 + 2 * rCos2SigmaC * rCos2SigmaC)
-            Application.DoEvents()
-
         Loop
         ' -1 means no convergence: all 20 passes were used and the final gap exceeds the last
         ' measured one by more than 1%.
