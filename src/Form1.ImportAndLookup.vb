@@ -62,7 +62,7 @@ Partial Class Form1
             pn = IIf(chn = "" And False, 0, chn.LastIndexOf("?c=") + 1) + "?c=".Length
             pospoint = IIf(chn = "" And False, 0, chn.LastIndexOf("&z=") + 1)
             chn = Mid(chn, pn, pospoint - pn)
-            pt0 = chn.Split(CChar(","))
+            pt0 = chn.Split(","c)
             x0 = Val(pt0(0))
             y0 = Val(pt0(1))
         End If
@@ -103,7 +103,7 @@ erreur:
         ' remain.
         pospoint = IIf(chn = "" And False, 0, chn.LastIndexOf("&sp") + 1)
         chn = Mid(chn, 1, pospoint - 1)
-        pt0 = chn.Split(CChar(","))
+        pt0 = chn.Split(","c)
         ' This link gives latitude before longitude, the reverse of the Geoportail one.
         y0 = Val(pt0(0))
         x0 = Val(pt0(1))
@@ -126,7 +126,7 @@ erreur:
         ' Option1(0) selects the Myco headers, any other choice the POI ones.
         If Not Option1(0).Checked Then TEntetes = ChnEntetePOI
         wid = ListView2.Width
-        entetesTbl = TEntetes.Split(CChar(";"))
+        entetesTbl = TEntetes.Split(";"c)
         ListView2.Columns.Clear()
         ' Widths are fractions of the grid width, with a fixed 40 pixels for the last column. At
         ' 1200 pixels they are 100, 100, 240, 109, 240, 200, 80, 80 and 40. The header string
@@ -328,7 +328,7 @@ erreur:
 
     Private Function RecodeDate(ByVal date0 As String) As String
         Dim chntbl() As String
-        chntbl = date0.Split(CChar("."))
+        chntbl = date0.Split("."c)
         ' Two-digit year pivot: below 50 gives 20xx, otherwise 19xx, so 49 gives 2049 and 50 gives
         ' 1950. The input needs at least three dot-separated parts.
         If Val(chntbl(2)) < 50 Then

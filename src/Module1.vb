@@ -187,7 +187,7 @@ Module Module1
         Dim rB As Double = 6356752.3142
 
         Dim rF As Double = (rA - rB) / rA
-        Dim rL As Double = (CDbl(1000000.0) * p2.Lon - CDbl(1000000.0) * p1.Lon) / CDbl(1000000.0)
+        Dim rL As Double = (1000000.0 * p2.Lon - 1000000.0 * p1.Lon) / 1000000.0
         Dim rU1 As Double = Math.Atan((1 - rF) * Math.Tan(p1.Lat))
         Dim rU2 As Double = Math.Atan((1 - rF) * Math.Tan(p2.Lat))
         Dim rSinU1 As Double = Math.Sin(rU1)
@@ -238,8 +238,8 @@ Module Module1
             rCosLambda = Math.Cos(rLambda)
             rSinSigma = Math.Sqrt((rCosU2 * rSinLambda) * (rCosU2 * rSinLambda) + (rCosU1 * rSinU2 - rSinU1 * rCosU2 * rCosLambda) * (rCosU1 * rSinU2 - rSinU1 * rCosU2 * rCosLambda))
             ' Coincident points give 0.
-            If rSinSigma = CDbl(0) Then
-                Return (0D)
+            If rSinSigma = 0 Then
+                Return 0
             End If
             rCosSigma = rSinU1 * rSinU2 + rCosU1 * rCosU2 * rCosLambda
             rSigma = Atn2(rSinSigma, rCosSigma)
@@ -252,9 +252,9 @@ Module Module1
             ' Both points are on the equator here. Since cos²α is zero, the division below cannot
             ' run, so the distance is taken along the equator from rA and the longitude
             ' difference, in km like the result below.
-            If rCosSqAlpha = CDbl(0) Then
+            If rCosSqAlpha = 0 Then
                 'cas pour longitude = 0  5/09/10
-                DistGeodes = Math.Abs(rA * rL) / CDbl(1000)
+                DistGeodes = Math.Abs(rA * rL) / 1000
                 Exit Function
             End If
 
@@ -271,7 +271,7 @@ Module Module1
         Loop
         ' -1 means no convergence: all 20 passes were used and the final gap exceeds the last
         ' measured one by more than 1%.
-        If CBool(rIterLimit = CDbl(0)) And (Math.Abs(rLambda - rLambdaP) - erreur) / erreur > 0.01 Then
+        If rIterLimit = 0 And (Math.Abs(rLambda - rLambdaP) - erreur) / erreur > 0.01 Then
             DistGeodes = -1
             Return (DistGeodes)
 
@@ -281,11 +281,11 @@ Module Module1
         rA2 = rCosSqAlpha * (rA * rA - rB * rB) / (rB * rB)
         args = (-768 + rA2 * (320 - 175 * rA2))
         argd2 = (4096 + rA2 * args)
-        rA = 1 + rA2 / CDbl(16384) * argd2
+        rA = 1 + rA2 / 16384 * argd2
         B = 0.0
         args = (-128 + rA2 * (74 - 47 * rA2))
         argd2 = (256 + rA2 * args)
-        B = rA2 / CDbl(1024) * argd2
+        B = rA2 / 1024 * argd2
         args = (-3 + 4 * rCos2SigmaC * rCos2SigmaC)
         argd2 = (-3 + 4 * rSinSigma * rSinSigma)
         argd3 = (rCos2SigmaC * args * argd2)
@@ -294,7 +294,7 @@ Module Module1
         rDeltaSigma = B * rSinSigma * (rCos2SigmaC + B / 4 * argd5)
         DistGeodes = rB * rA * (rSigma - rDeltaSigma)
         ' Converts metres to kilometres.
-        DistGeodes = DistGeodes / CDbl(1000)
+        DistGeodes = DistGeodes / 1000
         On Error GoTo 0
         Exit Function
 
