@@ -199,17 +199,16 @@ Quitter:
     Private Sub Form1_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Dim Cancel As Integer = IIf(eventArgs.Cancel, 1, 0)
         Dim UnloadMode As Integer = eventArgs.CloseReason
-        Dim reponse As String
+        Dim reponse As DialogResult
 
-        ' The result is compared with DialogResult numbers: 6 is Yes, 7 is No and 2 is Cancel.
         reponse = MessageBox.Show("Sauvegarder " & FicActuel & " ? ", Application.ProductName, MessageBoxButtons.YesNoCancel)
-        If reponse = 6 Then
+        If reponse = DialogResult.Yes Then
             ListeSauve(FicActuel)
             ' Environment.Exit ends the process at once, so the save must come before it.
             Environment.Exit(0)
         End If
-        If reponse = 7 Then Environment.Exit(0)
-        If reponse = 2 Then Cancel = 1
+        If reponse = DialogResult.No Then Environment.Exit(0)
+        If reponse = DialogResult.Cancel Then Cancel = 1
         eventArgs.Cancel = Cancel <> 0
     End Sub
     Private Sub Frame6_MouseMove(ByRef Button As Integer, ByRef Shift As Integer, ByRef x As Single, ByRef y As Single)
@@ -300,7 +299,7 @@ Err:
             Case 0 'mnfic(2) "Ouvrir"
                 If LigneActive > 0 Then
                     Reponse = MessageBox.Show("La grille va être effacée. Continuer ?", Application.ProductName, MessageBoxButtons.YesNo)
-                    If Reponse = 7 Then Exit Sub
+                    If Reponse = DialogResult.No Then Exit Sub
                 End If
                 If Option1(0).Checked Then
                     Cliquetxt = SuffBot & ".csv"
@@ -367,7 +366,7 @@ Err:
                 mnfic(3).Enabled = True
             Case 3 'mnfic(5) "Nouveau"
                 Reponse = MsgBox("Nouvelle liste. La iste actuelle sera écrasée. : confirmer ", MsgBoxStyle.OkCancel)
-                If Reponse = 2 Then Exit Sub
+                If Reponse = MsgBoxResult.Cancel Then Exit Sub
                 ListView2.Items.Clear()
                 LigneActive = 0
                 Label7.Text = " "
@@ -556,13 +555,12 @@ Err:
         eventArgs.KeyChar = Convert.ToChar(KeyAscii)
     End Sub
     Private Sub Text1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles _Text1_1.MouseDown, _Text1_0.MouseDown, _Text1_8.MouseDown, _Text1_5.MouseDown, _Text1_4.MouseDown, _Text1_7.MouseDown, _Text1_6.MouseDown, _Text1_2.MouseDown, _Text1_3.MouseDown
-        Dim Button As Integer = eventArgs.Button
         ' ModifierKeys divided by &H10000 gives 1 for Shift, 2 for Ctrl and 4 for Alt. Ctrl+Shift
         ' (&H30000) gives 3.
         Dim Shift As Integer = System.Windows.Forms.Control.ModifierKeys \ &H10000
         Dim Index As Integer = Array.IndexOf(Text1, eventSender)
 
-        If Button = 2097152 Then ' button =2^21 pour bouton droit
+        If eventArgs.Button = MouseButtons.Right Then
             ' The previously edited box loses its highlight before Text_Act moves to this one.
             Text1(Text_Act).BackColor = Color.White
             Text_Act = Index

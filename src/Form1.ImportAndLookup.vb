@@ -192,7 +192,7 @@ erreur:
         Dim chn As String
 
         chn = My.Computer.Clipboard.GetText
-        lg(0) = Chr(13).ToString
+        lg(0) = vbCr
         ' Lines are split on CR alone. A row is added only for a piece that decode_poi_Warner
         ' reads whole (Ligneptr 0), so an empty or malformed piece adds nothing.
         result = chn.Split(lg, StringSplitOptions.None)
@@ -427,7 +427,7 @@ erreur:
     Private Sub AProposToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AProposToolStripMenuItem.Click
         Dim appVer As String
         appVer = My.Application.Info.Version.ToString
-        MsgBox("G. Calvoto " + Chr(13) + "dec 2012" + Chr(13) + "V. " + appVer)
+        MsgBox("G. Calvoto " + vbCr + "dec 2012" + vbCr + "V. " + appVer)
     End Sub
 
     Private Sub GroupBox1_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GroupBox1.Enter
