@@ -22,7 +22,7 @@ Module Jscript
         Dim separateur As String = vbCr + "\"
         Dim tCle() As String
         Dim tSSCle() As String
-        Dim i, nb, j As Integer
+        Dim i, nb As Integer
 
         Dim ChEnt As String
 
@@ -32,7 +32,6 @@ Module Jscript
 
         ' This splits on CR followed by a backslash. The loop starts at index 1, so the text
         ' before the first separator is skipped.
-        tCle = Split(file, separateur)
         tCle = Split(file, separateur)
         nb = UBound(tCle)
         For i = 1 To nb

@@ -136,7 +136,6 @@ Module Module1
         Dim j As Char
 
 
-        Dim i As Integer
         For Each j In x
             If j = ","c Then j = "."c
             Buf &= j
@@ -153,7 +152,6 @@ Module Module1
         Dim j As Char
 
 
-        Dim i As Integer
         For Each j In x
             If j = ","c Then j = "."c
             sOS.Append(j)
@@ -168,7 +166,6 @@ Module Module1
     ''' </summary>
     Public Function ExisteFile(ByVal FileN As String, Optional ByRef Msg As String = "", Optional ByRef oui As Integer = 0) As Boolean
         Dim long_fic As Long
-        Dim Buf As String
         ExisteFile = False
 
         On Error Resume Next
@@ -194,8 +191,6 @@ Module Module1
         Dim rCosU1 As Double = Math.Cos(rU1)
         Dim rSinU2 As Double = Math.Sin(rU2)
         Dim rCosU2 As Double = Math.Cos(rU2)
-        Dim rL2 As Double = rL
-        Dim rL2Pi As Double = 2 * PI
 
         Dim rLambda As Double
         Dim rLambdaP As Double
@@ -221,9 +216,9 @@ Module Module1
         Dim erreur As Double
         Dim bBFlag As Integer
 
-        rLambda = rL2
+        rLambda = rL
         ' rLambdaP starts at 2pi so that the loop runs at least once.
-        rLambdaP = rL2Pi
+        rLambdaP = 2 * PI
         rIterLimit = 20
 
         ' Vincenty inverse iteration. It stops when lambda changes by less than EPSILON (1e-5 rad)
@@ -265,15 +260,14 @@ Module Module1
             a = -1 + 2 * rCos2SigmaC * rCos2SigmaC
             da = rCos2SigmaC + C * rCosSigma * a
             Dim db As Double = (1 - C) * (rF * rSinAlpha)
-            rLambda = rL2 + db * (rSigma + C * rSinSigma * da)
+            rLambda = rL + db * (rSigma + C * rSinSigma * da)
             Application.DoEvents()
 
         Loop
         ' -1 means no convergence: all 20 passes were used and the final gap exceeds the last
         ' measured one by more than 1%.
         If rIterLimit = 0 And (Math.Abs(rLambda - rLambdaP) - erreur) / erreur > 0.01 Then
-            DistGeodes = -1
-            Return (DistGeodes)
+            Return -1
 
         End If
         ' This is u² = cos²α(a²−b²)/b². From the next line on, rA holds Vincenty's A coefficient
@@ -282,7 +276,6 @@ Module Module1
         args = (-768 + rA2 * (320 - 175 * rA2))
         argd2 = (4096 + rA2 * args)
         rA = 1 + rA2 / 16384 * argd2
-        B = 0.0
         args = (-128 + rA2 * (74 - 47 * rA2))
         argd2 = (256 + rA2 * args)
         B = rA2 / 1024 * argd2
@@ -392,11 +385,10 @@ L0:
     ''' </summary>
     Function TxtOte_extension_chemin(Str As String) As String
         'recupere texte sans extension mais avec le chemin
-        Dim ch, ch2 As String
+        Dim ch As Integer
 
         ch = InStrRev(Str, ".")
-        ch2 = Left(Str, ch - 1)
-        Return (ch2)
+        Return Left(Str, ch - 1)
 
     End Function
 
