@@ -15,35 +15,27 @@ Partial Class Form1
         ' lit le fichier text contenant la date de la dernière mise à jour du programme
         ' sur le WEB
         Const fic_tmp As String = "$#$text.tmp"
-        Dim Buf_web, Rétour As String
-        Dim Adress_web As String
-        Dim Avail As String
+        Dim Buf_web As String
         ' Frees file number 1 and deletes any leftover temp file so that the download starts
         ' clean.
         FileClose(1)
         If Dir(fic_tmp) <> "" Then Kill(fic_tmp)
-
-        Adress_web = Ficweb_maj
 
 
         Try
 
             Buf_web = ""
 
-            Avail = My.Computer.Network.IsAvailable()
-
-            My.Computer.Network.DownloadFile(Adress_web, fic_tmp)
+            My.Computer.Network.DownloadFile(Ficweb_maj, fic_tmp)
             FileOpen(1, fic_tmp, OpenMode.Input)
             ' Each Input overwrites Buf_web, so only the last field survives. The update date must
             ' be the last entry in the file.
             While Not (EOF(1))
                 Input(1, Buf_web)
-                Buf_web = Buf_web
             End While
             FileClose(1)
-            Rétour = Buf_web
             Kill(fic_tmp)
-            Return Rétour
+            Return Buf_web
         Catch
             MsgBox("pas de référence de mise à jour disponible ou accès serveur impossible")
             Return ""
@@ -51,25 +43,21 @@ Partial Class Form1
         End Try
     End Function
     Function Date_Application_active() As String
-        Dim str As String
         ' This format must match the one parsed in verification_MAJ and the one in the web file,
         ' e.g. 05/09/2010/14/30. The invariant culture keeps the slashes whatever the system's
         ' date separator.
-        str = System.IO.File.GetLastWriteTime(Nom_Fic_exe).ToString("dd/MM/yyyy/HH/mm", Globalization.CultureInfo.InvariantCulture)
-        Return str
+        Return System.IO.File.GetLastWriteTime(Nom_Fic_exe).ToString("dd/MM/yyyy/HH/mm", Globalization.CultureInfo.InvariantCulture)
     End Function
     Sub verification_MAJ()
         Dim dat1, dat2 As Date
         Dim rep As Integer
         Dim Buf1, Buf2 As String
-        Buf1 = Date_Application_active()
-        Buf1 = Trim(Buf1)
+        Buf1 = Trim(Date_Application_active())
         ' This parse sits outside the Try, so a failure here reaches the caller.
         dat1 = Date.ParseExact(Buf1, "dd/MM/yyyy/HH/mm", Globalization.CultureInfo.InvariantCulture)
 
         Try
-            Buf2 = Date_fic_MAJ_application_web()
-            Buf2 = Trim(Buf2)
+            Buf2 = Trim(Date_fic_MAJ_application_web())
             ' A "" from a failed download, already told, makes ParseExact throw, and the Catch
             ' then ends the check. Any other text that does not parse is told there.
             dat2 = Date.ParseExact(Buf2, "dd/MM/yyyy/HH/mm", Globalization.CultureInfo.InvariantCulture)
