@@ -32,7 +32,6 @@ Partial Class Form1
             System.Windows.Forms.Application.DoEvents()
         End While
         FraFlash.Visible = False
-        Dim col As Color
     End Sub
 
     Public Sub DecodeGeoportail()
@@ -40,7 +39,6 @@ Partial Class Form1
         Dim pospoint As Integer
         Dim pn As Integer
         Dim chn As String
-        Dim chn2Cpl As String
         Dim pt0() As String
         Dim x0, y0 As Double
         Dim n As Integer
@@ -51,21 +49,17 @@ Partial Class Form1
             Text1(n).Text = ""
         Next
         chn = My.Computer.Clipboard.GetText
-        chn2Cpl = ""
 
-        ' This condition is always true, so parsing always runs. An empty or unrecognised
-        ' clipboard fails in Mid, Split or the array access and ends in the beep.
-        If Not (chn = "" And False) Then
-            ' pn is the 1-based position just after the last "?c=", and pospoint is the 1-based
-            ' position of the last "&z=". The coordinates are taken from this stretch, longitude
-            ' first.
-            pn = IIf(chn = "" And False, 0, chn.LastIndexOf("?c=") + 1) + "?c=".Length
-            pospoint = IIf(chn = "" And False, 0, chn.LastIndexOf("&z=") + 1)
-            chn = Mid(chn, pn, pospoint - pn)
-            pt0 = chn.Split(","c)
-            x0 = Val(pt0(0))
-            y0 = Val(pt0(1))
-        End If
+        ' pn is the 1-based position just after the last "?c=", and pospoint is the 1-based
+        ' position of the last "&z=". The coordinates are taken from this stretch, longitude
+        ' first. An empty or unrecognised clipboard fails in Mid, Split or the array access and
+        ' ends in the beep.
+        pn = chn.LastIndexOf("?c=") + 1 + "?c=".Length
+        pospoint = chn.LastIndexOf("&z=") + 1
+        chn = Mid(chn, pn, pospoint - pn)
+        pt0 = chn.Split(","c)
+        x0 = Val(pt0(0))
+        y0 = Val(pt0(1))
         Text1(0).Text = CvDecUS(CStr(x0))
         Text1(1).Text = CvDecUS(CStr(y0))
         ' The query takes latitude first, so Text1(1) goes before Text1(0). Errors raised by the
@@ -90,18 +84,17 @@ erreur:
 
         On Error GoTo erreur
 
-        chn = ""
         For n = 0 To 1
             Text1(n).Text = ""
         Next
         chn = My.Computer.Clipboard.GetText
         ' pn is the 1-based position of the "&" of the last "&ll=". Dropping pn + 3 characters
         ' from the left keeps what follows the "=".
-        pn = IIf(chn = "" And False, 0, chn.LastIndexOf("&ll=") + 1)
+        pn = chn.LastIndexOf("&ll=") + 1
         chn = Strings.Right(chn, chn.Length - pn - 3)
         ' Example: in "48.85,2.35&spn=..." the "&sp" is at position 11, so the first 10 characters
         ' remain.
-        pospoint = IIf(chn = "" And False, 0, chn.LastIndexOf("&sp") + 1)
+        pospoint = chn.LastIndexOf("&sp") + 1
         chn = Mid(chn, 1, pospoint - 1)
         pt0 = chn.Split(","c)
         ' This link gives latitude before longitude, the reverse of the Geoportail one.
@@ -234,29 +227,24 @@ erreur:
         '   tbl(9)
         '----------------------------------------------------------------------------------------------------------
 
-        Dim ch(), Sep, chx As String
+        Dim ch(), chx As String
 
         Dim tchn() As String
 
-        Sep = ""
-        chx = ""
         ' A missing field or separator raises an error and sets err to 1, leaving tbl partly
         ' filled from this line.
         On Error GoTo erreurProc1
-        Sep = ","
-        ch = ligne.Split(Sep.Chars(0))
+        ch = ligne.Split(","c)
         tbl(0) = Trim(ch(0))
         tbl(1) = Trim(ch(1))
         ' The third field is quoted, so its first character and its last two (closing bracket and
         ' quote) are dropped. For example, "P1(05.03.13 14:20 A)" gives code P1, date 05/03/2013,
         ' time 14:20 and tbl(5) A.
         chx = Mid(ch(2), 2, ch(2).Length - 3)
-        Sep = "("
-        tchn = chx.Split(Sep.Chars(0))
+        tchn = chx.Split("("c)
         tbl(2) = tchn(0)
         chx = tchn(1)
-        Sep = " "
-        tchn = chx.Split(Sep.Chars(0))
+        tchn = chx.Split(" "c)
         tbl(3) = RecodeDate(tchn(0))
         tbl(4) = tchn(1)
         tbl(5) = tchn(2)
@@ -286,12 +274,9 @@ erreurProc1:
         '   tbl(7) altitude
         '   tbl(8)
         '   tbl(9)
-        Dim ch(), Sep, chx As String
-        Sep = ""
-        chx = ""
+        Dim ch() As String
         On Error GoTo erreur
-        Sep = ","
-        ch = ligne.Split(Sep.Chars(0))
+        ch = ligne.Split(","c)
         tbl(0) = CStr(CvDec(ch(4)))
         tbl(1) = CStr(CvDec(ch(3)))
         Exit Sub
@@ -314,12 +299,9 @@ erreur:
         '   tbl(7) altitude
         '   tbl(8)
         '   tbl(9)
-        Dim ch(), Sep, chx As String
-        Sep = ""
-        chx = ""
+        Dim ch() As String
         On Error GoTo erreur
-        Sep = ","
-        ch = ligne.Split(Sep.Chars(0))
+        ch = ligne.Split(","c)
         ' Fields 4 and 3 are stored in that order, swapping them into tbl(0) and tbl(1).
         tbl(0) = CStr(CvDec(ch(4)))   'y
         tbl(1) = CStr(CvDec(ch(3)))   'x
@@ -390,7 +372,6 @@ erreur:
     Public Sub DecodeGeoInv(ByVal Cible As String)
         'recupere l'adresse dans <formatted_address>
 
-        Dim url As String
         Dim urlElts As String
         Dim chn As String
         Dim result As String
@@ -398,12 +379,9 @@ erreur:
         Dim wc As System.Net.WebClient
         Dim lg As Integer
 
-        url = Cible
-        result = Nothing
         wc = New System.Net.WebClient
-        url = Cible
         ' A network or HTTP failure raises out of this method to the caller.
-        fichier = wc.OpenRead(url)
+        fichier = wc.OpenRead(Cible)
         ' Closing the reader at End Using closes the stream, whether the reading ends or fails.
         Using mysr As New System.IO.StreamReader(fichier)
             result = mysr.ReadToEnd()
@@ -455,10 +433,8 @@ erreur:
             Me.flash(System.Drawing.ColorTranslator.ToOle(Color.Green), "Coordonnées non définies", 1.5)
             Exit Sub
         End If
-        yg = Text1(1).Text
-        yg = yg.Trim
-        xg = Text1(0).Text
-        xg = xg.Trim
+        yg = Text1(1).Text.Trim
+        xg = Text1(0).Text.Trim
         If yg = "" Or xg = "" Then
             Me.flash(System.Drawing.ColorTranslator.ToOle(Color.Blue), "Coordonnées non définies", 1.5)
             Exit Sub
@@ -536,7 +512,6 @@ erreur:
         Dim PtC, PtD As Pt_GEOGRAPHIQUE
         Dim myUrl As String
 
-        myUrl = "http://maps.google.com/maps?output=kml&saddr=@28.635308,77.22496+&daddr=@29.152161,76.069336&key=XXX"
         PtC = New Pt_GEOGRAPHIQUE
         PtD = New Pt_GEOGRAPHIQUE
         PtC.LatDegDD = RefLat
@@ -597,10 +572,8 @@ erreur:
             Me.flash(System.Drawing.ColorTranslator.ToOle(Color.Green), "Coordonnées non définies", 1.5)
             Return ""
         End If
-        yg = Text1(1).Text
-        yg = yg.Trim
-        xg = Text1(0).Text
-        xg = xg.Trim
+        yg = Text1(1).Text.Trim
+        xg = Text1(0).Text.Trim
         yg = CvDecUS(yg)
         xg = CvDecUS(xg)
         If yg = "" Or xg = "" Then
@@ -612,7 +585,6 @@ erreur:
     End Function
 
     Public Sub DecodeAltitude(ByVal Cible As String)
-        Dim url As String
         Dim urlElts As String
         Dim chn As String
         Dim result As String
@@ -620,11 +592,8 @@ erreur:
         Dim wc As System.Net.WebClient
         Dim lg As Integer
 
-        url = Cible
-        result = Nothing
         wc = New System.Net.WebClient
-        url = Cible
-        fichier = wc.OpenRead(url)
+        fichier = wc.OpenRead(Cible)
         ' Closing the reader at End Using closes the stream, whether the reading ends or fails.
         Using mysr As New System.IO.StreamReader(fichier)
             result = mysr.ReadToEnd()
@@ -655,10 +624,8 @@ erreur:
             Me.flash(System.Drawing.ColorTranslator.ToOle(Color.Green), "Coordonnées non définies", 1.5)
             Return ""
         End If
-        yg = Text1(1).Text
-        yg = yg.Trim
-        xg = Text1(0).Text
-        xg = xg.Trim
+        yg = Text1(1).Text.Trim
+        xg = Text1(0).Text.Trim
         If yg = "" Or xg = "" Then
             Me.flash(System.Drawing.ColorTranslator.ToOle(Color.Blue), "Coordonnées non définies", 1.5)
             Return ""
