@@ -88,13 +88,9 @@ Partial Friend Class Form1
     End Sub
     Private Sub RAZ_Couleur()
         Dim i As Integer
-        Dim t As Integer
-        Dim t1 As Integer
-        t = 1
-        t1 = ListView2.Items.Count
         ' Items are 0-based, hence i - 1 with the 1-based counter. An empty list runs no
         ' iteration.
-        For i = t To t1
+        For i = 1 To ListView2.Items.Count
             ListView2.Items(i - 1).ForeColor = Color.Black
         Next i
     End Sub
@@ -106,10 +102,8 @@ Partial Friend Class Form1
     Private Sub substitue(ByRef chn As String, ByRef sep1 As String, ByRef sep2 As String)
         Dim chninter As String
         Dim l1 As Integer
-        Dim l2 As Integer
         Dim p1 As Integer = 1
         l1 = sep1.Length
-        l2 = sep2.Length
         p1 = chn.IndexOf(sep1) + 1 '= 0 si pas trouvé
         ' Each pass searches the whole string again, so sep1 must not be empty and sep2 must not
         ' contain sep1, or the loop never ends.
@@ -120,7 +114,6 @@ Partial Friend Class Form1
         Loop
     End Sub
     Private Sub Command6_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles _Command6_0.Click
-        Dim Index As Integer = Array.IndexOf(Command6, eventSender)
         Chercher(0)
     End Sub
     Private Sub Command7_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles _Command7_1.Click, _Command7_0.Click
@@ -197,8 +190,6 @@ Partial Friend Class Form1
 Quitter:
     End Sub
     Private Sub Form1_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        Dim Cancel As Integer = IIf(eventArgs.Cancel, 1, 0)
-        Dim UnloadMode As Integer = eventArgs.CloseReason
         Dim reponse As DialogResult
 
         reponse = MessageBox.Show("Sauvegarder " & FicActuel & " ? ", Application.ProductName, MessageBoxButtons.YesNoCancel)
@@ -208,8 +199,7 @@ Quitter:
             Environment.Exit(0)
         End If
         If reponse = DialogResult.No Then Environment.Exit(0)
-        If reponse = DialogResult.Cancel Then Cancel = 1
-        eventArgs.Cancel = Cancel <> 0
+        If reponse = DialogResult.Cancel Then eventArgs.Cancel = True
     End Sub
     Private Sub Frame6_MouseMove(ByRef Button As Integer, ByRef Shift As Integer, ByRef x As Single, ByRef y As Single)
         If Button = 1 Then
@@ -231,11 +221,9 @@ Quitter:
             ligne = ListView2.FocusedItem.Index + 1
             LigneActive = ligne
             ListView2.FocusedItem.ForeColor = Color.Red
-            Text1(0).Text = ListView2.Items.Item(ligne - 1).Text
-            Text1(0).Text = CdblStr(Text1(0).Text)
+            Text1(0).Text = CdblStr(ListView2.Items.Item(ligne - 1).Text)
 
-            Text1(1).Text = ListView2.Items.Item(ligne - 1).SubItems(1).Text
-            Text1(1).Text = CdblStr(Text1(1).Text)
+            Text1(1).Text = CdblStr(ListView2.Items.Item(ligne - 1).SubItems(1).Text)
 
             Text1(2).Text = ListView2.Items.Item(ligne - 1).SubItems(2).Text
             ' Reading SubItems(3) to (8) needs nine columns, which the loaders give every row.
@@ -323,10 +311,9 @@ Err:
                 RepDefaut = System.IO.Path.GetDirectoryName(CMDialog1Open.FileName)
                 ListeCharge(NomComplet)
                 ListView2.Focus()
-                Dim evt As New System.EventArgs()
                 ' Calling the click handler fills the edit boxes from the focused row right after
                 ' loading.
-                listview2_Click(ListView2, evt)
+                listview2_Click(ListView2, New System.EventArgs())
                 Label4.Text = NomComplet
                 FicActuel = NomComplet
                 mnfic(3).Enabled = True
@@ -548,16 +535,12 @@ Err:
     End Sub
     Private Sub Text1_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles _Text1_1.KeyPress, _Text1_0.KeyPress, _Text1_8.KeyPress, _Text1_5.KeyPress, _Text1_4.KeyPress, _Text1_7.KeyPress, _Text1_6.KeyPress, _Text1_2.KeyPress, _Text1_3.KeyPress
         Dim KeyAscii As Integer = Asc(eventArgs.KeyChar)
-        Debug.WriteLine("")
         If KeyAscii = 0 Then
             eventArgs.Handled = True
         End If
         eventArgs.KeyChar = Convert.ToChar(KeyAscii)
     End Sub
     Private Sub Text1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles _Text1_1.MouseDown, _Text1_0.MouseDown, _Text1_8.MouseDown, _Text1_5.MouseDown, _Text1_4.MouseDown, _Text1_7.MouseDown, _Text1_6.MouseDown, _Text1_2.MouseDown, _Text1_3.MouseDown
-        ' ModifierKeys divided by &H10000 gives 1 for Shift, 2 for Ctrl and 4 for Alt. Ctrl+Shift
-        ' (&H30000) gives 3.
-        Dim Shift As Integer = System.Windows.Forms.Control.ModifierKeys \ &H10000
         Dim Index As Integer = Array.IndexOf(Text1, eventSender)
 
         If eventArgs.Button = MouseButtons.Right Then

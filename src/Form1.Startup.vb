@@ -141,12 +141,12 @@ Partial Friend Class Form1
         testWebOK()  'necessaire avant ouverture site web
         LigneActive = 0
         CR = Environment.NewLine
-        Me.Text = "PoiBase10janv1 V1.2" + "  " + "ZK2012"
+        Me.Text = "PoiBase10janv1 V1.2  ZK2012"
 
         FicDefaut = "mesStations.csv"
 
-        ChnEnteteMyco = "Longitude; Latitude;" + " " + "Lieudit;" + " " + "date ; Espèces;Ecologie" + ";" + "Zone;" + "R/Dét" + ";" + "Dep"
-        ChnEntetePOI = "Longitude; Latitude;" + " " + "Lieudit;" + " " + "date ; texte1;texte2" + ";" + "type POI;" + "accomp" + ";" + "Dep"
+        ChnEnteteMyco = "Longitude; Latitude; Lieudit; date ; Espèces;Ecologie;Zone;R/Dét;Dep"
+        ChnEntetePOI = "Longitude; Latitude; Lieudit; date ; texte1;texte2;type POI;accomp;Dep"
         SuffBot = ".Bot"
         SuffPOI = ".Poi"
         Me.mnfic(3).Enabled = False
@@ -162,11 +162,10 @@ Partial Friend Class Form1
         ' The suffix boxes show the suffixes in force, those of the settings file if it has them.
         Text2(0).Text = SuffBot
         Text2(1).Text = SuffPOI
-        Dim s As String = ChnEnteteMyco
 
         ' This runs after IniCharge, so a heading from the settings file is used. The default
         ' gives 9 parts, one per text box, with spaces kept.
-        ChEnt = s.Split(";"c)
+        ChEnt = ChnEnteteMyco.Split(";"c)
 
         ' Assigning a Date to Text uses the current culture's short date form.
         Text1(3).Text = Today  ' va chercher la date avec todey
@@ -180,11 +179,9 @@ Partial Friend Class Form1
             Call ListeCharge(FicDefaut)
 
         Else
-            Dim Itm As ListViewItem
             ' The blank row gives the click handler a row to act on. The RemoveAt below removes
             ' row 0 whichever branch ran.
-            Itm = Me.ListView2.Items.Add("")
-            Itm = Nothing
+            Me.ListView2.Items.Add("")
         End If
         Call listview2_Click(ListView2, New System.EventArgs())
         Me.ListView2.Items.RemoveAt(0)
@@ -198,7 +195,7 @@ Partial Friend Class Form1
         Dim Field As String = ""
 
         ' The settings file sits next to the executable.
-        FicIni = My.Application.Info.DirectoryPath + "\" + "PoiBase10janv1" + ".ini"
+        FicIni = My.Application.Info.DirectoryPath + "\PoiBase10janv1.ini"
         ' On first run the file is written from the values Init set before calling IniCharge, so
         ' those defaults must be assigned earlier.
         If Not ExisteFile(FicIni, "", 0) Then
