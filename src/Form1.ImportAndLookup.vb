@@ -321,8 +321,8 @@ erreur:
     End Function
 
     Public Sub appel_distance()
-        Dim distance_metres As Double
-        Dim PtA, PtRef As Pt_GEOGRAPHIQUE
+        Dim distance_km As Double
+        Dim PtA, PtCoord As Pt_GEOGRAPHIQUE
 
 
         PtA.LatDegDD = RefLat
@@ -330,14 +330,14 @@ erreur:
 
         ' Text1(1) holds the latitude and Text1(0) the longitude. DistGeodes works on the angles
         ' from dtR, not on the degree values.
-        PtRef.LatDegDD = Val(Text1(1).Text)
-        PtRef.LonDegDD = Val(Text1(0).Text)
+        PtCoord.LatDegDD = Val(Text1(1).Text)
+        PtCoord.LonDegDD = Val(Text1(0).Text)
 
         PtA.Lat = dtR(PtA.LatDegDD)
         PtA.Lon = dtR(PtA.LonDegDD)
-        PtRef.Lat = dtR(PtRef.LatDegDD)
-        PtRef.Lon = dtR(PtRef.LonDegDD)
-        distance_metres = DistGeodes(PtA, PtRef)
+        PtCoord.Lat = dtR(PtCoord.LatDegDD)
+        PtCoord.Lon = dtR(PtCoord.LonDegDD)
+        distance_km = DistGeodes(PtA, PtCoord)
     End Sub
 
     Private Sub MonthCalendar1_DateChanged(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DateRangeEventArgs) Handles MonthCalendar1.DateChanged
@@ -372,7 +372,7 @@ erreur:
     Public Sub DecodeGeoInv(ByVal Cible As String)
         'recupere l'adresse dans <formatted_address>
 
-        Dim urlElts As String
+        Dim repere As String
         Dim chn As String
         Dim result As String
         Dim fichier As System.IO.Stream
@@ -386,13 +386,13 @@ erreur:
         Using mysr As New System.IO.StreamReader(fichier)
             result = mysr.ReadToEnd()
         End Using
-        urlElts = "<formatted_address>"
+        repere = "<formatted_address>"
         ' Takes the text between the first <formatted_address> and the next closing tag. If the
         ' closing tag is absent, the address field is cleared.
-        lg = InStr(result, urlElts)
-        chn = Mid(result, lg + Len(urlElts))
-        urlElts = "</formatted_address>"
-        lg = InStr(chn, urlElts)
+        lg = InStr(result, repere)
+        chn = Mid(result, lg + Len(repere))
+        repere = "</formatted_address>"
+        lg = InStr(chn, repere)
         If lg > 0 Then
             chn = Mid(chn, 1, lg - 1)
             _Text1_2.Text = chn
@@ -585,7 +585,7 @@ erreur:
     End Function
 
     Public Sub DecodeAltitude(ByVal Cible As String)
-        Dim urlElts As String
+        Dim repere As String
         Dim chn As String
         Dim result As String
         Dim fichier As System.IO.Stream
@@ -598,14 +598,14 @@ erreur:
         Using mysr As New System.IO.StreamReader(fichier)
             result = mysr.ReadToEnd()
         End Using
-        urlElts = "elevation"
+        repere = "elevation"
         ' With a reply laid out as "elevation" : 1608.6, the start skips the word plus three
         ' characters and lands on the blank before the number, which Val ignores. The value ends
         ' before the first comma.
-        lg = InStr(result, urlElts) + 3
-        chn = Mid(result, lg + Len(urlElts))
-        urlElts = ","
-        lg = InStr(chn, urlElts) - 1
+        lg = InStr(result, repere) + 3
+        chn = Mid(result, lg + Len(repere))
+        repere = ","
+        lg = InStr(chn, repere) - 1
         ' If no comma follows the value, the whole field is cleared, the address included.
         If lg > 0 Then
             chn = Mid(chn, 1, lg)
