@@ -634,11 +634,9 @@ Quitter:
 Quitter:
     End Sub
     Private Function IsConnected() As Boolean
-        Dim check_conn As Boolean
         ' GetIsNetworkAvailable is true when any network interface is up, including one without
         ' internet access.
-        check_conn = System.Net.NetworkInformation.NetworkInterface.GetIsNetworkAvailable()
-        Return check_conn
+        Return System.Net.NetworkInformation.NetworkInterface.GetIsNetworkAvailable()
     End Function
 
     Public Sub Tst_Web()

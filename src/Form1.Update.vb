@@ -21,7 +21,6 @@ Partial Class Form1
         FileClose(1)
         If Dir(fic_tmp) <> "" Then Kill(fic_tmp)
 
-
         Try
 
             Buf_web = ""
